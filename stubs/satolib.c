@@ -27,14 +27,18 @@ static const char *printers_folder(void)
     return folder ? folder : "";
 }
 
+/* Puts the folder of the printer named name into path; true when that printer is installed. */
+static int printer_folder(const char *name, char *path, size_t size)
+{
+    struct stat st;
+    snprintf(path, size, "%s/%s", printers_folder(), name);
+    return stat(path, &st) == 0 && S_ISDIR(st.st_mode);
+}
+
 static int is_printer(const struct dirent *entry)
 {
     char path[4096];
-    struct stat st;
-    if (entry->d_name[0] == '.')
-        return 0;
-    snprintf(path, sizeof path, "%s/%s", printers_folder(), entry->d_name);
-    return stat(path, &st) == 0 && S_ISDIR(st.st_mode);
+    return entry->d_name[0] != '.' && printer_folder(entry->d_name, path, sizeof path);
 }
 
 /* Appends one line, made from the format and the call's arguments, to the connected printer. */
@@ -86,11 +90,7 @@ int GetTELRIVIA_PrinterList(char *names)
 int ConnectPrinter(const char *name)
 {
     char path[4096];
-    struct stat st;
-    if (!name || !name[0])
-        return 0;
-    snprintf(path, sizeof path, "%s/%s", printers_folder(), name);
-    if (stat(path, &st) != 0 || !S_ISDIR(st.st_mode))
+    if (!name || !name[0] || !printer_folder(name, path, sizeof path))
         return 0;
     strcpy(connected, path);
     return 1;
