@@ -139,21 +139,21 @@ int SetConfigOfPrinter(int speed, int density, int orientation, int autoCut, int
                        int backFeeding)
 {
     return send_line("SetConfigOfPrinter %d,%d,%d,%d,%d,%d\n", speed, density, orientation, autoCut,
-                cuttingPeriod, backFeeding);
+                     cuttingPeriod, backFeeding);
 }
 
 int SetPaper(int horizontalMargin, int verticalMargin, int width, int length, int mediaType,
              int offset, int gap)
 {
     return send_line("SetPaper %d,%d,%d,%d,%d,%d,%d\n", horizontalMargin, verticalMargin, width, length,
-                mediaType, offset, gap);
+                     mediaType, offset, gap);
 }
 
 int PrintTrueFont(int x, int y, const char *fontName, int fontSize, int rotation, int italic,
                   int bold, int underline, const char *text, int compression)
 {
     return send_line("PrintTrueFont %d,%d,%s,%d,%d,%d,%d,%d,%s,%d\n", x, y, fontName, fontSize,
-                rotation, italic, bold, underline, text, compression);
+                     rotation, italic, bold, underline, text, compression);
 }
 
 int PrintBlock(int startX, int startY, int endX, int endY, int option, int thickness)
@@ -165,14 +165,14 @@ int PrintDeviceFont(int x, int y, int font, int horizontalMulti, int verticalMul
                     int bold, const char *text)
 {
     return send_line("PrintDeviceFont %d,%d,%d,%d,%d,%d,%d,%s\n", x, y, font, horizontalMulti,
-                verticalMulti, rotation, bold, text);
+                     verticalMulti, rotation, bold, text);
 }
 
 int Print1DBarcode(int x, int y, int type, int narrow, int wide, int height, int rotation, int hri,
                    const char *data)
 {
     return send_line("Print1DBarcode %d,%d,%d,%d,%d,%d,%d,%d,%s\n", x, y, type, narrow, wide, height,
-                rotation, hri, data);
+                     rotation, hri, data);
 }
 
 int PrintDataMatrix(int x, int y, int size, int reverse, int rotation, const char *data)
@@ -189,7 +189,7 @@ int PrintPDF417(int x, int y, int maxRow, int maxCol, int ecLevel, int dataType,
                 int originPoint, int moduleWidth, int barHeight, int rotation, const char *data)
 {
     return send_line("PrintPDF417 %d,%d,%d,%d,%d,%d,%d,%d,%d,%d,%d,%s\n", x, y, maxRow, maxCol, ecLevel,
-                dataType, hri, originPoint, moduleWidth, barHeight, rotation, data);
+                     dataType, hri, originPoint, moduleWidth, barHeight, rotation, data);
 }
 
 static int32_t little_endian(const unsigned char *bytes)
