@@ -126,7 +126,7 @@ Public Module mdlSATOLIB_x86
     ''     True   :成功
     ''     False  :失敗
     ''=====================================
-    Public Declare Function PrintDeviceFontW_x86 Lib "SATOLIB.dll" Alias "PrintDeviceFontW" (ByVal nHorizontalPos As Integer, ByVal nVerticalPos As Integer, ByVal nFontName As Integer, ByVal nHorizontalMulti As Integer, ByVal nVerticalMulti As Integer, ByVal nRotation As Integer, ByVal bBold As Boolean, <MarshalAs(UnmanagedType.LPStr)> ByVal szText As String, ByVal nCodePage As Integer) As Boolean
+    Public Declare Function PrintDeviceFontW_x86 Lib "SATOLIB.dll" Alias "PrintDeviceFontW" (ByVal nHorizontalPos As Integer, ByVal nVerticalPos As Integer, ByVal nFontName As Integer, ByVal nHorizontalMulti As Integer, ByVal nVerticalMulti As Integer, ByVal nRotation As Integer, ByVal bBold As Boolean, <MarshalAs(UnmanagedType.LPWStr)> ByVal szText As String, ByVal nCodePage As Integer) As Boolean
 
     ''=====================================
     ''    SetConfigOfPrinter_x86
