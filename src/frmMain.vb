@@ -52,9 +52,7 @@ Public Class frmMain
 
         Try
             Dim s_Prtlist As StringBuilder
-            Dim Rtn_Cnt As Integer
 
-            Dim del As String
             Dim sub_str() As String
 
             ' The Finally block restores this cursor even on the early Return or on an exception.
@@ -69,8 +67,7 @@ Public Class frmMain
             If (SATOLIB.GetTELRIVIA_PrinterList(s_Prtlist) <= 0) Then Return False
 
 
-            del = "^"
-            sub_str = s_Prtlist.ToString.Split(del)
+            sub_str = s_Prtlist.ToString.Split("^"c)
 
             cmbPrtList.Items.AddRange(sub_str)
 
