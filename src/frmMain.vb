@@ -95,7 +95,7 @@ Public Class frmMain
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
         Dim prt_name As String
-        Dim resolution As Integer
+        Dim density As Integer
 
         '===================================================
         '   Check & Set defaults
@@ -147,8 +147,8 @@ Public Class frmMain
 
         Dim d_ty As Integer
 
-        ' Despite its name, resolution here holds the selected density, 1 to 20.
-        resolution = Convert.ToInt32(cmbDensity.Text)
+        ' The selected density, 1 to 20.
+        density = Convert.ToInt32(cmbDensity.Text)
 
         ' Gap is 0, continuous is 1 and black mark is 2. Gap stays the default when neither other
         ' button is checked.
@@ -173,7 +173,7 @@ Public Class frmMain
 
         SATOLIB.SetCharacterset(0, 6)
         ' CInt(True) is -1 in VB, so the cut flag is passed as -1 when checked and 0 otherwise.
-        SATOLIB.SetConfigOfPrinter(-1, resolution, 0, CInt(rdoCut.Checked), 0, True)
+        SATOLIB.SetConfigOfPrinter(-1, density, 0, CInt(rdoCut.Checked), 0, True)
         SATOLIB.SetPaper(m_X, m_Y, p_Width, p_Height, d_ty, 0, 16)
 
 
