@@ -17,7 +17,7 @@ Public Class frmMain
 
     Private Sub InitControls()
         Try
-            Dim sinch As Double
+            Dim size_mm As Double
             Dim str As New StringBuilder(256)
 
             If (SATOLIB.GetDllVersion(str)) Then
@@ -29,12 +29,11 @@ Public Class frmMain
             ' Print is enabled only when at least one printer was listed.
             btnPrint.Enabled = Me.GetInstalledPrinter
 
-            ' 101.6 x 152.4 mm is a 4 x 6 inch label. The format keeps at most three decimals, so
-            ' 152.39999999999998 shows as 152.4.
-            sinch = 101.6
-            txtP_Width.Text = sinch.ToString("###0.###")
-            sinch = 152.39999999999998
-            txtP_Height.Text = sinch.ToString("###0.###")
+            ' 101.6 x 152.4 mm is a 4 x 6 inch label.
+            size_mm = 101.6
+            txtP_Width.Text = size_mm.ToString("###0.###")
+            size_mm = 152.4
+            txtP_Height.Text = size_mm.ToString("###0.###")
 
             txtMargin_X.Text = "0"
             txtMargin_Y.Text = "0"
