@@ -253,13 +253,13 @@ Public Class frmMain
         '===PDF417 Code=======
         X = 1 * unit
         Y = 114 * unit
-        Dim w As Integer = 8
-        Dim r As Integer = 8
+        Dim max_row As Integer = 8
+        Dim max_col As Integer = 8
 
         Dim pdata3 As String
         pdata3 = "Example Label Printer, This is for test."
 
-        SATOLIB.PrintPDF417(X, Y, w, r, 0, 0, False, 1, 3 * scale, 14 * scale, 0, pdata3)
+        SATOLIB.PrintPDF417(X, Y, max_row, max_col, 0, 0, False, 1, 3 * scale, 14 * scale, 0, pdata3)
 
         SATOLIB.PrintBlock(1 * unit, 80 * unit, 71 * unit, 112 * unit, 4, 4)
         SATOLIB.PrintImageLib(1 * unit, 122 * unit, "TELRIVIA.bmp", 0, False)
