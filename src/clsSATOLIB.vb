@@ -5,8 +5,8 @@ Imports System.Text
 ''' </summary>
 Public Class clsSATOLIB
 
-    Public Function GetDllVersion(ByVal strTelriviaPrtList As StringBuilder) As Boolean
-        Return GetDllVersion_x86(strTelriviaPrtList)
+    Public Function GetDllVersion(ByVal strDllVersion As StringBuilder) As Boolean
+        Return GetDllVersion_x86(strDllVersion)
     End Function
 
     ''' <summary>

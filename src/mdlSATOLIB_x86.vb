@@ -64,13 +64,13 @@ Public Module mdlSATOLIB_x86
     ''    GetDllVersion_x86
     ''-------------------------------------
     ''SATOLIB.DLLバージョン情報取得
-    ''[out]strTelriviaPrtList - Satoプリンタ名の組み合わせ
+    ''[out]strDllVersion - バージョン情報
     ''
     ''戻り値:Boolean
     ''     True   :成功
     ''     False  :失敗
     ''=====================================
-    Public Declare Function GetDllVersion_x86 Lib "SATOLIB.dll" Alias "GetDllVersion" (ByVal strTelriviaPrtList As StringBuilder) As Boolean
+    Public Declare Function GetDllVersion_x86 Lib "SATOLIB.dll" Alias "GetDllVersion" (ByVal strDllVersion As StringBuilder) As Boolean
 
     ''=====================================
     ''    GetPrinterResolution_x86
